@@ -11,7 +11,7 @@ Partial Public Class Form1
         Dim Res As Integer
         Dim LmtsvChecked As Integer
         Dim AxisSel As Integer
-        Dim status As MOT_CMP_STAT
+        Dim status As Pci9016.MOT_CMP_STAT
         Dim DO_ret As UInt32
         Dim RecCmdPos, CmdPos, FbPos As Integer
         Dim CurVel As Double
