@@ -78,7 +78,7 @@ Partial Public Class Form1
                 dgrdAxisStatus.Rows(j).Cells(0).Value = CmdPos.ToString()
                 dgrdAxisStatus.Rows(j).Cells(1).Value = RecCmdPos.ToString()
                 dgrdAxisStatus.Rows(j).Cells(2).Value = CurVel.ToString("f1")
-                dgrdAxisStatus.Rows(j).Cells(3).Value = IIf(StopSet = 0, "Y", "N")
+                dgrdAxisStatus.Rows(j).Cells(3).Value = IIf(StopSet = 0, "N", "Y")
                 dgrdAxisStatus.Rows(j).Cells(4).Value = IIf(CmdSet1 = 0, "N", "Y")
                 dgrdAxisStatus.Rows(j).Cells(4).Style.BackColor = IIf(CmdSet1 = 0, CLR, System.Drawing.Color.Red)
                 dgrdAxisStatus.Rows(j).Cells(5).Value = IIf(CmdSet2 = 0, "N", "Y")
@@ -266,7 +266,7 @@ Partial Public Class Form1
         p9016_stop(AxisSel, 0)
     End Sub
 
-    Private Sub RadAxisSel_CheckedChanged(sender As Object, e As EventArgs) Handles RadAxisSel3.CheckedChanged, RadAxisSel2.CheckedChanged, RadAxisSel1.CheckedChanged, RadAxisSel0.CheckedChanged
+    Private Sub RadAxisSel_CheckedChanged(sender As Object, e As EventArgs) Handles RadAxisSel5.CheckedChanged, RadAxisSel4.CheckedChanged, RadAxisSel3.CheckedChanged, RadAxisSel2.CheckedChanged, RadAxisSel1.CheckedChanged, RadAxisSel0.CheckedChanged
         AxisUpdateDlg()
     End Sub
 
@@ -415,7 +415,7 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub RadCfgAxisSel_CheckedChanged(sender As Object, e As EventArgs) Handles RadCfgAxisSel1.CheckedChanged, RadCfgAxisSel0.CheckedChanged, RadCfgAxisSel3.CheckedChanged, RadCfgAxisSel2.CheckedChanged
+    Private Sub RadCfgAxisSel_CheckedChanged(sender As Object, e As EventArgs) Handles RadCfgAxisSel1.CheckedChanged, RadCfgAxisSel0.CheckedChanged, RadCfgAxisSel3.CheckedChanged, RadCfgAxisSel2.CheckedChanged, RadCfgAxisSel4.CheckedChanged, RadCfgAxisSel5.CheckedChanged
         Dim axisSel As Integer
 
         axisSel = CfgGetAxisSel()

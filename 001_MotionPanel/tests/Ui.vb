@@ -51,6 +51,18 @@ Public Module Ui
     End Sub
 
     ''' <summary>
+    ''' Clicks the button as a user does: on its tab, brought to the front first.
+    ''' </summary>
+    Public Sub Press(button As Button)
+        Dim page = button.Parent
+        While Not TypeOf page Is TabPage
+            page = page.Parent
+        End While
+        DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>
     ''' The text of a message box (its prompt), else the dialog's caption.
     ''' </summary>
     Public Function DialogText(dlg As Form) As String
