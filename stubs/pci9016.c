@@ -154,20 +154,12 @@ int p9016_get_io_status(int axis, unsigned int *status)
 
 int p9016_set_do(int card_no, unsigned int data)
 {
-    sim_card *c = sim_card_get(card_no);
-    if (c == NULL)
-        return SIM_ERR_PARAM;
-    c->dout = data & 0xFFFF;
-    return SIM_OK;
+    return sim_dout_set(card_no, data);
 }
 
 int p9016_get_do(int card_no, unsigned int *data)
 {
-    sim_card *c = sim_card_get(card_no);
-    if (c == NULL)
-        return SIM_ERR_PARAM;
-    *data = c->dout;
-    return SIM_OK;
+    return sim_dout_get(card_no, data);
 }
 
 /* The inputs are wired back to the outputs. */

@@ -143,6 +143,24 @@ int sim_home(int axis)
     return rtn;
 }
 
+int sim_dout_set(int card, unsigned int word)
+{
+    sim_card *c = sim_card_get(card);
+    if (c == NULL)
+        return SIM_ERR_PARAM;
+    c->dout = word & 0xFFFF;
+    return SIM_OK;
+}
+
+int sim_dout_get(int card, unsigned int *word)
+{
+    sim_card *c = sim_card_get(card);
+    if (c == NULL)
+        return SIM_ERR_PARAM;
+    *word = c->dout;
+    return SIM_OK;
+}
+
 static sim_cmp *cmp_get(int card, int index)
 {
     sim_card *c = sim_card_get(card);

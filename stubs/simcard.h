@@ -48,6 +48,9 @@ int sim_run(int axis, double vel);
 int sim_stop(int axis);
 /* Goes to the home switch at 0: both positions 0, homed. */
 int sim_home(int axis);
+/* The card's 16 output bits; the inputs are wired back to them. */
+int sim_dout_set(int card, unsigned int word);
+int sim_dout_get(int card, unsigned int *word);
 /* Compare channel index of the card: stores its settings; source is the card's axis 0..3. */
 int sim_cmp_enable(int card, int index, int enable, int level, int source, int length);
 int sim_cmp_set_ref(int card, int index, int pos);
