@@ -65,23 +65,13 @@ int p9016_home_config(int axis, int mode, int org_level, int ez_level)
 
 int p9016_set_t_profile(int axis, double start_vel, double max_vel, double acc, double dec)
 {
-    sim_axis *a = sim_axis_get(axis);
-    if (a == NULL)
-        return SIM_ERR_PARAM;
-    a->min_vel = start_vel;
-    a->max_vel = max_vel;
-    a->accel = acc;
-    a->decel = dec;
-    return SIM_OK;
+    return sim_set_profile(axis, start_vel, max_vel, acc, dec, 0);
 }
 
 /* dist_mode 1 moves to dist, 0 by dist. */
 int p9016_pmove(int axis, int dist, int dist_mode, int vel_mode)
 {
-    sim_axis *a = sim_axis_get(axis);
-    if (a == NULL)
-        return SIM_ERR_PARAM;
-    return sim_move(axis, dist_mode == 1 ? dist - a->cmd : dist);
+    return sim_move(axis, dist, dist_mode == 1);
 }
 
 int p9016_vmove(int axis, int plus_dir, int vel_mode)
@@ -114,14 +104,7 @@ int p9016_get_pos(int axis, int cntr_no, int *pos)
 
 int p9016_set_pos(int axis, int cntr_no, int pos)
 {
-    sim_axis *a = sim_axis_get(axis);
-    if (a == NULL || cntr_no < 0 || cntr_no > 1)
-        return SIM_ERR_PARAM;
-    if (cntr_no == 0)
-        a->cmd = pos;
-    else
-        a->act = pos;
-    return SIM_OK;
+    return sim_set_pos(axis, cntr_no, pos);
 }
 
 int p9016_get_motion_status(int axis, unsigned int *status)

@@ -35,13 +35,12 @@ int p9018_axis_cont_move(int axis, double vel)
 
 int p9018_axis_incr_move(int axis, int incr)
 {
-    return sim_move(axis, incr);
+    return sim_move(axis, incr, 0);
 }
 
 int p9018_axis_abs_move(int axis, int pos)
 {
-    sim_axis *a = sim_axis_get(axis);
-    return a == NULL ? SIM_ERR_PARAM : sim_move(axis, pos - a->cmd);
+    return sim_move(axis, pos, 1);
 }
 
 int p9018_axis_home(int axis, double vel, int use_index)
@@ -56,20 +55,12 @@ int p9018_axis_abort(int axis)
 
 int p9018_axis_set_cmd_pos(int axis, int pos)
 {
-    sim_axis *a = sim_axis_get(axis);
-    if (a == NULL)
-        return SIM_ERR_PARAM;
-    a->cmd = pos;
-    return SIM_OK;
+    return sim_set_pos(axis, 0, pos);
 }
 
 int p9018_axis_set_act_pos(int axis, int pos)
 {
-    sim_axis *a = sim_axis_get(axis);
-    if (a == NULL)
-        return SIM_ERR_PARAM;
-    a->act = pos;
-    return SIM_OK;
+    return sim_set_pos(axis, 1, pos);
 }
 
 int p9018_axis_set_servo_on(int axis, int on)
@@ -84,15 +75,7 @@ int p9018_axis_set_servo_on(int axis, int on)
 int p9018_axis_set_profile(int axis, double min_vel, double max_vel, double accel, double decel,
                            double jerk)
 {
-    sim_axis *a = sim_axis_get(axis);
-    if (a == NULL)
-        return SIM_ERR_PARAM;
-    a->min_vel = min_vel;
-    a->max_vel = max_vel;
-    a->accel = accel;
-    a->decel = decel;
-    a->jerk = jerk;
-    return SIM_OK;
+    return sim_set_profile(axis, min_vel, max_vel, accel, decel, jerk);
 }
 
 /* The axis's slot for a PN_NUMBER (1000, 1004..1017), or -1. */

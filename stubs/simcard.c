@@ -98,14 +98,40 @@ sim_axis *sim_axis_get(int axis)
     return a;
 }
 
-int sim_move(int axis, double dist)
+int sim_move(int axis, double pos, int absolute)
 {
     sim_axis *a = sim_axis_get(axis);
     if (a == NULL)
         return SIM_ERR_PARAM;
     if (a->running)
         return SIM_ERR_BUSY;
-    shift(axis, dist);
+    shift(axis, absolute ? pos - a->cmd : pos);
+    return SIM_OK;
+}
+
+int sim_set_pos(int axis, int counter, double pos)
+{
+    sim_axis *a = sim_axis_get(axis);
+    if (a == NULL || counter < 0 || counter > 1)
+        return SIM_ERR_PARAM;
+    if (counter == 0)
+        a->cmd = pos;
+    else
+        a->act = pos;
+    return SIM_OK;
+}
+
+int sim_set_profile(int axis, double min_vel, double max_vel, double accel, double decel,
+                    double jerk)
+{
+    sim_axis *a = sim_axis_get(axis);
+    if (a == NULL)
+        return SIM_ERR_PARAM;
+    a->min_vel = min_vel;
+    a->max_vel = max_vel;
+    a->accel = accel;
+    a->decel = decel;
+    a->jerk = jerk;
     return SIM_OK;
 }
 
@@ -134,9 +160,9 @@ int sim_stop(int axis)
 
 int sim_home(int axis)
 {
-    sim_axis *a = sim_axis_get(axis);
-    int rtn = a != NULL ? sim_move(axis, -a->cmd) : SIM_ERR_PARAM;
+    int rtn = sim_move(axis, 0, 1);
     if (rtn == SIM_OK) {
+        sim_axis *a = sim_axis_get(axis);
         a->act = 0;
         a->homed = 1;
     }

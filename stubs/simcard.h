@@ -41,8 +41,12 @@ int sim_close(void);
 /* The axis brought up to the present, or NULL when it or its card is not installed. */
 sim_axis *sim_axis_get(int axis);
 sim_card *sim_card_get(int card);
-/* Moves the axis by dist at once: SIM_ERR_BUSY while it runs. */
-int sim_move(int axis, double dist);
+/* Moves the axis at once to pos (absolute) or by pos: SIM_ERR_BUSY while it runs. */
+int sim_move(int axis, double pos, int absolute);
+/* Sets counter 0 (command) or 1 (feedback) of the axis. */
+int sim_set_pos(int axis, int counter, double pos);
+int sim_set_profile(int axis, double min_vel, double max_vel, double accel, double decel,
+                    double jerk);
 /* Runs the axis at vel until sim_stop: SIM_ERR_BUSY while it runs. */
 int sim_run(int axis, double vel);
 int sim_stop(int axis);

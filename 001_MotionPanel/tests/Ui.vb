@@ -40,6 +40,17 @@ Public Module Ui
     End Function
 
     ''' <summary>
+    ''' Runs body on a Form1 started as the program starts it, and closes the form after.
+    ''' </summary>
+    Public Sub WithForm(body As Action(Of Form1))
+        Run(Sub()
+                Dim f = Start()
+                body(f)
+                f.Close()
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Pumps the message loop long enough for Timer1 to tick at least twice.
     ''' </summary>
     Public Sub Pump(Optional ms As Integer = 350)
