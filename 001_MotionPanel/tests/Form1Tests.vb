@@ -145,6 +145,7 @@ Public Class Form1Tests
                         f.TxtAxisPos1.Text = "100"
                         f.TxtAxisPos2.Text = "200"
                         Ui.Press(f.BtnAxisRun)
+                        Ui.Pump()
                         For i = 1 To 10
                             Ui.Pump(60)
                             seen.Add(CStr(f.dgrdAxisStatus.Rows(0).Cells(0).Value))
