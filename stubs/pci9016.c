@@ -12,7 +12,8 @@
 #define DRIVER_VER 0x0102
 #define LOGIC_VER 0x0003
 
-enum { OUTMODE, IPTMODE, EL_LEVEL, ALARM_ENABLE, ALARM_TYPE, HOME_MODE, ORG_LEVEL, EZ_LEVEL };
+/* Slots of the settings below, after those of p9016_axis_set_parameter. */
+enum { OUTMODE = 18, IPTMODE, EL_LEVEL, ALARM_ENABLE, ALARM_TYPE, HOME_MODE, ORG_LEVEL, EZ_LEVEL };
 
 int p9016_initial(int *count, int *ids)
 {
@@ -61,6 +62,11 @@ int p9016_home_config(int axis, int mode, int org_level, int ez_level)
     if (rtn == SIM_OK)
         rtn = store(axis, ORG_LEVEL, org_level);
     return rtn != SIM_OK ? rtn : store(axis, EZ_LEVEL, ez_level);
+}
+
+int p9016_axis_set_parameter(int axis, int param_num, int value)
+{
+    return sim_set_param(axis, param_num, value);
 }
 
 int p9016_set_t_profile(int axis, double start_vel, double max_vel, double acc, double dec)

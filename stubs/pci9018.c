@@ -78,27 +78,17 @@ int p9018_axis_set_profile(int axis, double min_vel, double max_vel, double acce
     return sim_set_profile(axis, min_vel, max_vel, accel, decel, jerk);
 }
 
-/* The axis's slot for a PN_NUMBER (1000, 1004..1017), or -1. */
-static int param_slot(int param_num)
-{
-    return param_num == 1000 || (param_num >= 1004 && param_num <= 1017) ? param_num - 1000 : -1;
-}
-
 int p9018_axis_set_parameter(int axis, int param_num, int value)
 {
-    sim_axis *a = sim_axis_get(axis);
-    if (a == NULL || param_slot(param_num) < 0)
-        return SIM_ERR_PARAM;
-    a->config[param_slot(param_num)] = value;
-    return SIM_OK;
+    return sim_set_param(axis, param_num, value);
 }
 
 int p9018_axis_set_real_parameter(int axis, int param_num, double value)
 {
     sim_axis *a = sim_axis_get(axis);
-    if (a == NULL || param_slot(param_num) < 0)
+    if (a == NULL || sim_param_slot(param_num) < 0)
         return SIM_ERR_PARAM;
-    a->real_config[param_slot(param_num)] = value;
+    a->real_config[sim_param_slot(param_num)] = value;
     return SIM_OK;
 }
 
@@ -110,7 +100,8 @@ int p9018_axis_get_status(int axis, MOT_AXIS_STAT *stat)
         return SIM_ERR_PARAM;
     s.cmdPos = a->cmd;
     s.actPos = a->act;
-    s.cmdVel = s.actVel = a->vel;
+    s.cmdVel = a->vel;
+    s.actVel = sim_act_sign(a) * a->vel;
     s.homeSwitch = a->cmd == 0;
     s.inpos = !a->running;
     s.enabled = a->enabled;

@@ -81,7 +81,27 @@ static void shift(int axis, double dist)
     sim_axis *a = &axes[axis];
     cmp_match(axis, a->cmd, a->cmd + dist);
     a->cmd += dist;
-    a->act += dist;
+    a->act += sim_act_sign(a) * dist;
+}
+
+int sim_param_slot(int param_num)
+{
+    return param_num == 1000 || (param_num >= 1004 && param_num <= 1017) ? param_num - 1000 : -1;
+}
+
+int sim_set_param(int axis, int param_num, int value)
+{
+    sim_axis *a = sim_axis_get(axis);
+    if (a == NULL || sim_param_slot(param_num) < 0)
+        return SIM_ERR_PARAM;
+    a->config[sim_param_slot(param_num)] = value;
+    return SIM_OK;
+}
+
+/* Slots 4 and 6: PN_InvertOutputDirection and PN_InvertInputDirection. */
+int sim_act_sign(const sim_axis *a)
+{
+    return (a->config[4] != 0) != (a->config[6] != 0) ? -1 : 1;
 }
 
 sim_axis *sim_axis_get(int axis)

@@ -20,7 +20,7 @@ typedef struct {
     int running;
     double min_vel, max_vel, accel, decel, jerk;
     int enabled, homed;
-    int config[32];         /* settings the card is given, stored as they come */
+    int config[32];         /* settings the card is given: slot PN_NUMBER - 1000, else 18 on */
     double real_config[32];
 } sim_axis;
 
@@ -38,6 +38,11 @@ typedef struct {
 /* Reads the card ids from the environment variable env, resets all state; SIM_ERR_OPEN if open. */
 int sim_open(const char *env, int axes_per_card, unsigned int dout, int *count, int *ids);
 int sim_close(void);
+/* Stores a PN_NUMBER (1000, 1004..1017) setting of the axis in its slot, sim_param_slot or -1. */
+int sim_param_slot(int param_num);
+int sim_set_param(int axis, int param_num, int value);
+/* -1 when exactly one of output and input direction is inverted: feedback counts against command. */
+int sim_act_sign(const sim_axis *a);
 /* The axis brought up to the present, or NULL when it or its card is not installed. */
 sim_axis *sim_axis_get(int axis);
 sim_card *sim_card_get(int card);

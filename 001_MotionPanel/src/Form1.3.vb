@@ -55,6 +55,7 @@ Partial Public Class Form1
         If (0 <> rtn) Then
             MsgBox("控制卡初始化失败！(" & rtn.ToString & ")", MsgBoxStyle.Information, "错误提示")
             Application.Exit()
+            Exit Sub
         End If
 
         ' With no card found, no axis is configured and no menu entry is added.

@@ -293,7 +293,7 @@ Partial Public Class Form1
             LabelAxisPos2.Enabled = True
         Else
             TxtAxisPos2.Enabled = False
-            LabelAxisPos2.Enabled = True
+            LabelAxisPos2.Enabled = False
         End If
     End Sub
 
@@ -419,9 +419,8 @@ Partial Public Class Form1
         Dim axisSel As Integer
 
         axisSel = CfgGetAxisSel()
-        ' axisSel is the global axis number, including the card offset. Index polarity and
-        ' home-with-index are offered only when it is below 4.
-        If (axisSel < 4) Then
+        ' Index polarity and home-with-index are offered only on the first four axes of a card.
+        If ((axisSel Mod AXES_PER_DEV) < 4) Then
             Me.GroupBoxCfgIndexPolarity.Enabled = True
             Me.RadHomeAndIndex.Enabled = True
         Else
@@ -489,18 +488,21 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Every result is overwritten and none is checked. DirInv, PelEnable and NelEnable are stored
-    ''' but not passed by any call here.
+    ''' Every result is overwritten and none is checked.
     ''' </summary>
     Public Sub ConfigAxis(axis As Int32)
         Dim Res As Integer
 
         ' 输出模式
         Res = p9016_set_pls_outmode(axis, NcConfig.AxisOutputMode(axis))
+        Res = p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_InvertOutputDirection, NcConfig.AxisOutputDirInv(axis))
         ' 输入模式
         Res = p9016_set_pls_iptmode(axis, NcConfig.AxisInputMode(axis))
+        Res = p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_InvertInputDirection, NcConfig.AxisInputDirInv(axis))
         ' set EL
         Res = p9016_set_el_level(axis, NcConfig.AxisPelType(axis))
+        Res = p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_PosLimitSwitchEnable, NcConfig.AxisPelEnable(axis))
+        Res = p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_NegLimitSwitchEnable, NcConfig.AxisNelEnable(axis))
         ' 故障设置
         Res = p9016_set_alarm(axis, NcConfig.AxisFaultEnable(axis), NcConfig.AxisFaultType(axis))
         ' set Home

@@ -51,7 +51,7 @@ Public Class Form1Tests
         Ui.Run(Sub()
                    Dim shown As New List(Of String)
                    Ui.Start(shown)
-                   Assert.Equal("控制卡初始化失败！(12)", shown(0))
+                   Assert.Equal({"控制卡初始化失败！(12)"}, shown)
                End Sub)
     End Sub
 
@@ -73,8 +73,11 @@ Public Class Form1Tests
                         f.RadCfgAxisSel1.Checked = True
                         f.RadAxisOutputCwCcw.Checked = True
                         f.RadHomeAndIndex.Checked = True
+                        f.RadOutputInvEnable.Checked = True
                         Ui.Press(f.BtnCfgApply)
                         Assert.True(IO.File.Exists(IniPath))
+                        f.RadAxisSel1.Checked = True
+                        Assert.Equal({"100", "-100"}, RunAndRead(f, f.RadAxisAbsJog, "100", 1))
                     End Sub)
         Ui.WithForm(Sub(f)
                         f.RadCfgAxisSel1.Checked = True
@@ -219,6 +222,8 @@ Public Class Form1Tests
                         Assert.True(f.ChkDO0.Checked)
                         Assert.Equal("1234.0", f.TxtAxisMaxVel.Text)
                         Assert.True(f.RadAxisOutputCwCcw.Checked)
+                        f.RadCfgAxisSel1.Checked = True
+                        Assert.True(f.RadHomeAndIndex.Enabled)
                         Pci9016.p9016_set_pos(13, 0, 4321)
                         Ui.Pump()
                         Assert.Equal("4321", f.dgrdAxisStatus.Rows(1).Cells(0).Value)
