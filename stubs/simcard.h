@@ -38,7 +38,7 @@ typedef struct {
 /* Reads the card ids from the environment variable env, resets all state; SIM_ERR_OPEN if open. */
 int sim_open(const char *env, int axes_per_card, unsigned int dout, int *count, int *ids);
 int sim_close(void);
-/* Stores a PN_NUMBER (1000, 1004..1017) setting of the axis in its slot, sim_param_slot or -1. */
+/* The config slot of a PN_NUMBER (1000, 1004..1017), or -1; sim_set_param stores an axis's one. */
 int sim_param_slot(int param_num);
 int sim_set_param(int axis, int param_num, int value);
 /* -1 when exactly one of output and input direction is inverted: feedback counts against command. */
