@@ -9,29 +9,24 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Dim Res As Integer
-        Dim LmtsvChecked As Integer
         Dim AxisSel As Integer
         Dim status As Pci9016.MOT_CMP_STAT
         Dim DO_ret As UInt32
-        Dim RecCmdPos, CmdPos, FbPos As Integer
+        Dim CmdPos, FbPos As Integer
         Dim CurVel As Double
-        Dim CmdSet1 As Integer
-        Dim CmdSet2 As Integer
-        Dim CmdSet3 As Integer
-        Dim CmdSet4 As Integer
-        Dim StopSet As Integer
-        Dim ServoOn As Integer
+        Dim PosLimit As Integer
+        Dim NegLimit As Integer
+        Dim HomeSwitch As Integer
         Dim Alarm As Integer
-        Dim Fault As Integer
+        Dim StopSet As Integer
+        Dim EmgStop As Integer
         Dim IO As UInt32
-        Dim Dio(16) As Integer
-        Dim kgp As UInt32
-        Dim gp(3) As UInt32
+        Dim DiData As UInt32
+        Dim Versions(3) As UInt32
         Dim j As Integer
         Dim CLR = System.Drawing.Color.Empty
 
-        kgp = 0
-        Dim drv_ver As UInt32
+        DiData = 0
 
         ' Row j of the grid is local axis j. The global axis number is the card number times
         ' AXES_PER_DEV plus j.
@@ -44,7 +39,7 @@ Partial Public Class Form1
                 Exit Sub
             End If
 
-            Res = p9016_get_pos(AxisSel, 1, RecCmdPos)
+            Res = p9016_get_pos(AxisSel, 1, FbPos)
 
             ' 电机状态
             p9016_get_motion_status(AxisSel, IO)
@@ -58,56 +53,48 @@ Partial Public Class Form1
             ' + - 按键
             p9016_get_io_status(AxisSel, IO)
             ' These bits are active-high: bit 0, bit 1, bit 2 and bit 8 give 1 when set.
-            CmdSet1 = IIf((IO And CUInt(1 << 0)) = 0, 0, 1)
-            CmdSet2 = IIf((IO And CUInt(1 << 1)) = 0, 0, 1)
+            PosLimit = IIf((IO And CUInt(1 << 0)) = 0, 0, 1)
+            NegLimit = IIf((IO And CUInt(1 << 1)) = 0, 0, 1)
 
             ' Soft org
-            CmdSet3 = IIf((IO And CUInt(1 << 2)) = 0, 0, 1)
+            HomeSwitch = IIf((IO And CUInt(1 << 2)) = 0, 0, 1)
             ' Index
-            CmdSet4 = IIf((IO And CUInt(1 << 8)) = 0, 0, 1)
+            Alarm = IIf((IO And CUInt(1 << 8)) = 0, 0, 1)
             ' EMG
-            ServoOn = IIf((IO And CUInt(1 << 4)) = 0, 1, 0)
+            EmgStop = IIf((IO And CUInt(1 << 4)) = 0, 1, 0)
 
-            If (CmdSet1 Or CmdSet2 Or CmdSet4) Then
-                LmtsvChecked = 1
-            Else
-                LmtsvChecked = 0
-            End If
-
-            If 1 Then
-                dgrdAxisStatus.Rows(j).Cells(0).Value = CmdPos.ToString()
-                dgrdAxisStatus.Rows(j).Cells(1).Value = RecCmdPos.ToString()
-                dgrdAxisStatus.Rows(j).Cells(2).Value = CurVel.ToString("f1")
-                dgrdAxisStatus.Rows(j).Cells(3).Value = IIf(StopSet = 0, "N", "Y")
-                dgrdAxisStatus.Rows(j).Cells(4).Value = IIf(CmdSet1 = 0, "N", "Y")
-                dgrdAxisStatus.Rows(j).Cells(4).Style.BackColor = IIf(CmdSet1 = 0, CLR, System.Drawing.Color.Red)
-                dgrdAxisStatus.Rows(j).Cells(5).Value = IIf(CmdSet2 = 0, "N", "Y")
-                dgrdAxisStatus.Rows(j).Cells(5).Style.BackColor = IIf(CmdSet2 = 0, CLR, System.Drawing.Color.Red)
-                dgrdAxisStatus.Rows(j).Cells(6).Value = IIf(CmdSet3 = 0, "N", "Y")
-                dgrdAxisStatus.Rows(j).Cells(7).Value = IIf(CmdSet4 = 0, "N", "Y")
-                dgrdAxisStatus.Rows(j).Cells(7).Style.BackColor = IIf(CmdSet4 = 0, CLR, System.Drawing.Color.Red)
-                dgrdAxisStatus.Rows(j).Cells(8).Value = IIf(ServoOn = 0, "N", "Y")
-                dgrdAxisStatus.Rows(j).Cells(8).Style.BackColor = IIf(ServoOn = 0, CLR, System.Drawing.Color.Red)
-                ' AxisRepeatMove
-                If (m_AxisRepeatMove(AxisSel) And (StopSet <> 0)) Then
-                    If (Math.Abs(CmdPos - m_AxisJogPos1(AxisSel)) < 1) Then
-                        ' Each reversal reloads the profile last stored in NcConfig for this axis,
-                        ' so edits made through Run apply on the next leg.
-                        p9016_set_t_profile(AxisSel, NcConfig.AxisMinVel(AxisSel), NcConfig.AxisMaxVel(AxisSel), NcConfig.AxisAccel(AxisSel), NcConfig.AxisDecel(AxisSel))
-                        p9016_pmove(AxisSel, m_AxisJogPos2(AxisSel), 1, 2)
-                    ElseIf (Math.Abs(CmdPos - m_AxisJogPos2(AxisSel)) < 1) Then
-                        p9016_set_t_profile(AxisSel, NcConfig.AxisMinVel(AxisSel), NcConfig.AxisMaxVel(AxisSel), NcConfig.AxisAccel(AxisSel), NcConfig.AxisDecel(AxisSel))
-                        p9016_pmove(AxisSel, m_AxisJogPos1(AxisSel), 1, 2)
-                    End If
+            dgrdAxisStatus.Rows(j).Cells(0).Value = CmdPos.ToString()
+            dgrdAxisStatus.Rows(j).Cells(1).Value = FbPos.ToString()
+            dgrdAxisStatus.Rows(j).Cells(2).Value = CurVel.ToString("f1")
+            dgrdAxisStatus.Rows(j).Cells(3).Value = IIf(StopSet = 0, "N", "Y")
+            dgrdAxisStatus.Rows(j).Cells(4).Value = IIf(PosLimit = 0, "N", "Y")
+            dgrdAxisStatus.Rows(j).Cells(4).Style.BackColor = IIf(PosLimit = 0, CLR, System.Drawing.Color.Red)
+            dgrdAxisStatus.Rows(j).Cells(5).Value = IIf(NegLimit = 0, "N", "Y")
+            dgrdAxisStatus.Rows(j).Cells(5).Style.BackColor = IIf(NegLimit = 0, CLR, System.Drawing.Color.Red)
+            dgrdAxisStatus.Rows(j).Cells(6).Value = IIf(HomeSwitch = 0, "N", "Y")
+            dgrdAxisStatus.Rows(j).Cells(7).Value = IIf(Alarm = 0, "N", "Y")
+            dgrdAxisStatus.Rows(j).Cells(7).Style.BackColor = IIf(Alarm = 0, CLR, System.Drawing.Color.Red)
+            dgrdAxisStatus.Rows(j).Cells(8).Value = IIf(EmgStop = 0, "N", "Y")
+            dgrdAxisStatus.Rows(j).Cells(8).Style.BackColor = IIf(EmgStop = 0, CLR, System.Drawing.Color.Red)
+            ' AxisRepeatMove
+            If (m_AxisRepeatMove(AxisSel) And (StopSet <> 0)) Then
+                If (Math.Abs(CmdPos - m_AxisJogPos1(AxisSel)) < 1) Then
+                    ' Each reversal reloads the profile last stored in NcConfig for this axis,
+                    ' so edits made through Run apply on the next leg.
+                    p9016_set_t_profile(AxisSel, NcConfig.AxisMinVel(AxisSel), NcConfig.AxisMaxVel(AxisSel), NcConfig.AxisAccel(AxisSel), NcConfig.AxisDecel(AxisSel))
+                    p9016_pmove(AxisSel, m_AxisJogPos2(AxisSel), 1, 2)
+                ElseIf (Math.Abs(CmdPos - m_AxisJogPos2(AxisSel)) < 1) Then
+                    p9016_set_t_profile(AxisSel, NcConfig.AxisMinVel(AxisSel), NcConfig.AxisMaxVel(AxisSel), NcConfig.AxisAccel(AxisSel), NcConfig.AxisDecel(AxisSel))
+                    p9016_pmove(AxisSel, m_AxisJogPos1(AxisSel), 1, 2)
                 End If
             End If
         Next
         ' 获得DI口
-        p9016_get_di(m_curCardNo, kgp)
+        p9016_get_di(m_curCardNo, DiData)
         Dim i As Int32
         For i = 0 To MOT_MAX_DIO - 1
             ' Inputs are active-low: a clear bit marks the input as on.
-            m_din(i) = IIf((kgp And (1 << i)) = 0, 1, 0)
+            m_din(i) = IIf((DiData And (1 << i)) = 0, 1, 0)
         Next
         ' UpdateDio must run before the DO word is built. It copies the DI state into the
         ' checkboxes and the DO checkboxes into m_dout, so the word written below matches the
@@ -134,11 +121,11 @@ Partial Public Class Form1
             Me.TxtCmpRefCount.Text = status.queItem.ToString()
         End If
         Me.LblAppVer.Text = g_AppVersionStr
-        p9016_get_version(m_curCardNo, gp(0), gp(1), gp(2))
+        p9016_get_version(m_curCardNo, Versions(0), Versions(1), Versions(2))
         ' Each version is shown as four hex digits, e.g. 258 as "0x0102".
-        Me.lblApiVer.Text = "0x" + gp(0).ToString("x4")
-        Me.LblDriverVer.Text = "0x" + gp(1).ToString("x4")
-        Me.LblLogicVer.Text = "0x" + gp(2).ToString("x4")
+        Me.lblApiVer.Text = "0x" + Versions(0).ToString("x4")
+        Me.LblDriverVer.Text = "0x" + Versions(1).ToString("x4")
+        Me.LblLogicVer.Text = "0x" + Versions(2).ToString("x4")
     End Sub
 
     ' 更新IO界面
@@ -398,12 +385,12 @@ Partial Public Class Form1
     ' 更新DIO界面
     Private Sub DioUpdateDlg()
         Dim Res As Integer
-        Dim kgp As UInt32
+        Dim DoData As UInt32
         Dim i As Int32
         Dim ChkDOs() As CheckBox = {ChkDO0, ChkDO1, ChkDO2, ChkDO3, ChkDO4, ChkDO5, ChkDO6, ChkDO7, ChkDO8, ChkDO9, ChkDO10, ChkDO11, ChkDO12, ChkDO13, ChkDO14, ChkDO15}
 
         ' DO
-        Res = p9016_get_do(m_curCardNo, kgp)
+        Res = p9016_get_do(m_curCardNo, DoData)
         If (Res <> 0) Then
             Return
         End If
@@ -411,7 +398,7 @@ Partial Public Class Form1
         For i = 0 To MOT_MAX_DIO - 1
             ' DO bits are read with the same inversion used when writing: a clear bit checks the
             ' box. If the read fails, the boxes keep their current state.
-            ChkDOs(i).Checked = IIf((kgp And (1 << i)) = 0, True, False)
+            ChkDOs(i).Checked = IIf((DoData And (1 << i)) = 0, True, False)
         Next
     End Sub
 
