@@ -7,8 +7,6 @@ Imports System
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Public g_AppVersionStr As String = "0x0106" ' This is the version of this program
 
     ''' <summary>

@@ -335,7 +335,7 @@ Partial Public Class Form1
         End If
     End Function
 
-    Private Sub CfgUpateDlg()
+    Private Sub CfgUpdateDlg()
         Dim axisSel As Integer
         axisSel = CfgGetAxisSel()
 
@@ -414,7 +414,7 @@ Partial Public Class Form1
             Me.GroupBoxCfgIndexPolarity.Enabled = False
             Me.RadHomeAndIndex.Enabled = False
         End If
-        CfgUpateDlg()
+        CfgUpdateDlg()
     End Sub
 
     ' 配置NC参数到卡
@@ -475,25 +475,23 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Every result is overwritten and none is checked.
+    ''' No result is checked.
     ''' </summary>
     Public Sub ConfigAxis(axis As Int32)
-        Dim Res As Integer
-
         ' 输出模式
-        Res = p9016_set_pls_outmode(axis, NcConfig.AxisOutputMode(axis))
-        Res = p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_InvertOutputDirection, NcConfig.AxisOutputDirInv(axis))
+        p9016_set_pls_outmode(axis, NcConfig.AxisOutputMode(axis))
+        p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_InvertOutputDirection, NcConfig.AxisOutputDirInv(axis))
         ' 输入模式
-        Res = p9016_set_pls_iptmode(axis, NcConfig.AxisInputMode(axis))
-        Res = p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_InvertInputDirection, NcConfig.AxisInputDirInv(axis))
+        p9016_set_pls_iptmode(axis, NcConfig.AxisInputMode(axis))
+        p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_InvertInputDirection, NcConfig.AxisInputDirInv(axis))
         ' set EL
-        Res = p9016_set_el_level(axis, NcConfig.AxisPelType(axis))
-        Res = p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_PosLimitSwitchEnable, NcConfig.AxisPelEnable(axis))
-        Res = p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_NegLimitSwitchEnable, NcConfig.AxisNelEnable(axis))
+        p9016_set_el_level(axis, NcConfig.AxisPelType(axis))
+        p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_PosLimitSwitchEnable, NcConfig.AxisPelEnable(axis))
+        p9016_axis_set_parameter(axis, Pci9016.PN_NUMBER.PN_NegLimitSwitchEnable, NcConfig.AxisNelEnable(axis))
         ' 故障设置
-        Res = p9016_set_alarm(axis, NcConfig.AxisFaultEnable(axis), NcConfig.AxisFaultType(axis))
+        p9016_set_alarm(axis, NcConfig.AxisFaultEnable(axis), NcConfig.AxisFaultType(axis))
         ' set Home
-        Res = p9016_home_config(axis, IIf(NcConfig.AxisHomeMode(axis) <> 0, 2, 0), NcConfig.AxisHomeSwType(axis), NcConfig.AxisIndexPolarity(axis))
+        p9016_home_config(axis, IIf(NcConfig.AxisHomeMode(axis) <> 0, 2, 0), NcConfig.AxisHomeSwType(axis), NcConfig.AxisIndexPolarity(axis))
     End Sub
 
     '  关于, 弹出关于对话框
@@ -513,7 +511,7 @@ Partial Public Class Form1
         Me.Text = "PCI-9016#" + sender.ToString
         m_curCardNo = m_cardIds(DeviceID)
         DioUpdateDlg()
-        CfgUpateDlg()
+        CfgUpdateDlg()
         AxisUpdateDlg()
     End Sub
 

@@ -86,7 +86,7 @@ Partial Public Class Form1
             '刷新轴信息
             AxisUpdateDlg()
             '刷新Cfg信息
-            CfgUpateDlg()
+            CfgUpdateDlg()
             'update DIO
             UpdateDio()
         End If
